@@ -50,6 +50,7 @@ Module Variables
     Public ReviewIndicator As Byte
 
     Public LogoImage As String
+    Public GalsaNor As String
 
 
 
