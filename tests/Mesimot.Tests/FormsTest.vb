@@ -1,0 +1,85 @@
+Imports System.IO
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs a test through the program's own forms (My.Forms, as the program joins them) on a fresh
+''' database beside the program, answering the message boxes that the forms show.
+''' </summary>
+Public MustInherit Class FormsTest
+    Implements IDisposable
+
+    Protected ReadOnly Boxes As New MessageBoxes()
+
+    Protected Sub New()
+        Variables.Matzav = 0
+        For Each file As String In {"MesimotDb.mdb", "LogIn.txt"}
+            IO.File.Delete(Path.Combine(Variables.App_Path(), file))
+        Next
+    End Sub
+
+    Friend ReadOnly Property Forms As Global.Mesimot.My.MyProject.MyForms
+        Get
+            Return Global.Mesimot.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Starts the program as its start does: the login window, and past it the main window.</summary>
+    Protected Sub StartProgram()
+        Forms.frmSismatKnisa.Show()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types a character into a control as the keyboard does, raising its KeyPress.</summary>
+    Protected Shared Sub Press(control As Control, key As Char)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyPressEventArgs(key)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The rows of a query on the program's database, read straight from the file.</summary>
+    Protected Shared Function Query(sql As String) As DataTable
+        Using connection As New SqliteConnection("Data Source=" & Path.Combine(Variables.App_Path(), "MesimotDb.mdb"))
+            Dim table As New DataTable()
+            Using adapter As New SqliteDataAdapter(sql, connection)
+                adapter.Fill(table)
+            End Using
+            Return table
+        End Using
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Boxes.Dispose()
+        For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
+            form.Dispose()
+        Next
+        Forms.frmMain = Nothing
+        Forms.frmSismatKnisa = Nothing
+        Application.DoEvents()
+    End Sub
+End Class
+
+''' <summary>Answers each message box that opens while a test runs, and keeps its caption and text.</summary>
+Public Class MessageBoxes
+    Implements IDisposable
+
+    Private WithEvents Clock As New Timer With {.Interval = 50}
+    Public ReadOnly Shown As New List(Of String)
+    Public Answer As DialogResult = DialogResult.OK
+
+    Public Sub New()
+        Clock.Start()
+    End Sub
+
+    Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
+        For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
+            Shown.Add(box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+            box.DialogResult = Answer
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Clock.Dispose()
+    End Sub
+End Class
