@@ -32,11 +32,21 @@ Public MustInherit Class FormsTest
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Types a character into a control as the keyboard does, raising its KeyPress.</summary>
-    Protected Shared Sub Press(control As Control, key As Char)
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyPressEventArgs(key)})
+    ''' <summary>Raises a control's event as Windows Forms does, through its protected On... method.</summary>
+    Protected Shared Sub Raise(control As Control, onEvent As String, args As EventArgs)
+        Dim method = control.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing)
+        method.Invoke(control, {args})
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Raises a control's KeyPress for a typed character; True when a handler refused it.</summary>
+    Protected Shared Function Press(control As Control, key As Char) As Boolean
+        Dim args As New KeyPressEventArgs(key)
+        Dim events = CType(GetType(ComponentModel.Component).GetProperty("Events", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(control), ComponentModel.EventHandlerList)
+        CType(events(GetType(Control).GetField("KeyPressEvent", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)), KeyPressEventHandler)(control, args)
+        Application.DoEvents()
+        Return args.Handled
+    End Function
 
     ''' <summary>The rows of a query on the program's database, read straight from the file.</summary>
     Protected Shared Function Query(sql As String) As DataTable
@@ -50,13 +60,13 @@ Public MustInherit Class FormsTest
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Boxes.Dispose()
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             form.Dispose()
         Next
         Forms.frmMain = Nothing
         Forms.frmSismatKnisa = Nothing
         Application.DoEvents()
+        Boxes.Dispose()
     End Sub
 End Class
 
