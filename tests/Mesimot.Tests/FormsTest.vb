@@ -49,8 +49,8 @@ Public MustInherit Class FormsTest
     End Function
 
     ''' <summary>The rows of a query on the program's database, read straight from the file.</summary>
-    Protected Shared Function Query(sql As String) As DataTable
-        Using connection As New SqliteConnection("Data Source=" & Path.Combine(Variables.App_Path(), "MesimotDb.mdb"))
+    Protected Shared Function Query(sql As String, Optional file As String = Nothing) As DataTable
+        Using connection As New SqliteConnection("Data Source=" & If(file, Path.Combine(Variables.App_Path(), "MesimotDb.mdb")))
             Dim table As New DataTable()
             Using adapter As New SqliteDataAdapter(sql, connection)
                 adapter.Fill(table)
@@ -65,21 +65,35 @@ Public MustInherit Class FormsTest
         Next
         Forms.frmMain = Nothing
         Forms.frmSismatKnisa = Nothing
+        Forms.frmSismaUpdate = Nothing
+        Forms.frmGibuy = Nothing
+        Forms.frmEmail = Nothing
         Application.DoEvents()
         Boxes.Dispose()
     End Sub
 End Class
 
-''' <summary>Answers each message box that opens while a test runs, and keeps its caption and text.</summary>
+''' <summary>
+''' Answers each message box that opens while a test runs, and keeps its caption and text; works a
+''' dialog that the program opens modally once it shows.
+''' </summary>
 Public Class MessageBoxes
     Implements IDisposable
 
     Private WithEvents Clock As New Timer With {.Interval = 50}
+    Private WithEvents DialogClock As New Timer With {.Interval = 50} ' a Timer's Tick does not run again inside itself
     Public ReadOnly Shown As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
+    Private ReadOnly Pending As New List(Of KeyValuePair(Of Type, Action(Of Form)))
 
     Public Sub New()
         Clock.Start()
+        DialogClock.Start()
+    End Sub
+
+    ''' <summary>Works the dialog of type T with the given steps once it shows.</summary>
+    Public Sub WhenShown(Of T As Form)(steps As Action(Of T))
+        Pending.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) steps(CType(f, T))))
     End Sub
 
     Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
@@ -89,7 +103,18 @@ Public Class MessageBoxes
         Next
     End Sub
 
+    Private Sub DialogClock_Tick(sender As Object, e As EventArgs) Handles DialogClock.Tick
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).ToList()
+            If Pending.Any(Function(p) p.Key Is dialog.GetType()) Then
+                Dim work = Pending.First(Function(p) p.Key Is dialog.GetType())
+                Pending.Remove(work)
+                work.Value.Invoke(dialog)
+            End If
+        Next
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Clock.Dispose()
+        DialogClock.Dispose()
     End Sub
 End Class
