@@ -1,0 +1,184 @@
+' Stand-in for the outside servers that Mesimot talks to and that can't be had here (see README):
+' - SMTP on port 587 of this machine, for smtp.gmail.com: EHLO, STARTTLS with a certificate for
+'   smtp.gmail.com, AUTH LOGIN and PLAIN, MAIL FROM, RCPT TO and DATA; each message is stored
+'   whole, as it was sent, as an .eml file in the mail folder.
+' - HTTP on port 80, for the vendor's ad list and download site: the files of the web folder,
+'   by their path.
+' Usage: Servers <mail folder> <web folder> <certificate .crt> <its key .key>, with OPENSSL_CONF
+' naming openssl.cnf beside this file, which lets TLS 1.0 in, as Mono's SmtpClient asks for it.
+Imports System.IO
+Imports System.Net
+Imports System.Net.Security
+Imports System.Net.Sockets
+Imports System.Security.Authentication
+Imports System.Security.Cryptography.X509Certificates
+Imports System.Text
+Imports System.Threading.Tasks
+
+Module Servers
+
+    Sub Main(args As String())
+        Dim mailFolder As String = Path.GetFullPath(args(0))
+        Dim webFolder As String = Path.GetFullPath(args(1))
+        Dim certificate As X509Certificate2 = X509Certificate2.CreateFromPemFile(args(2), args(3))
+        Directory.CreateDirectory(mailFolder)
+
+        Dim smtp As New TcpListener(IPAddress.Loopback, 587)
+        smtp.Start()
+        Console.WriteLine("SMTP on port 587; messages go to " & mailFolder)
+        Task.Run(Sub()
+                     Do
+                         Dim client As TcpClient = smtp.AcceptTcpClient()
+                         Task.Run(Sub() Call New SmtpSession(client, mailFolder, certificate).Run())
+                     Loop
+                 End Sub)
+
+        Dim web As New HttpListener()
+        web.Prefixes.Add("http://*:80/")
+        web.Start()
+        Console.WriteLine("HTTP on port 80; files from " & webFolder)
+        Do
+            Serve(web.GetContext(), webFolder)
+        Loop
+    End Sub
+
+    Private Sub Serve(context As HttpListenerContext, webFolder As String)
+        Dim file As String = Path.GetFullPath(Path.Combine(webFolder, Uri.UnescapeDataString(context.Request.Url.AbsolutePath).TrimStart("/"c)))
+        If file.StartsWith(webFolder & Path.DirectorySeparatorChar) AndAlso IO.File.Exists(file) Then
+            Dim body As Byte() = IO.File.ReadAllBytes(file)
+            context.Response.ContentLength64 = body.Length
+            context.Response.OutputStream.Write(body, 0, body.Length)
+        Else
+            context.Response.StatusCode = 404
+        End If
+        context.Response.Close()
+    End Sub
+
+End Module
+
+''' <summary>One SMTP conversation with a client, as a mail submission server holds it.</summary>
+Class SmtpSession
+    Private ReadOnly Client As TcpClient
+    Private ReadOnly MailFolder As String
+    Private ReadOnly Certificate As X509Certificate2
+    Private Stream As Stream
+    Private Reader As StreamReader
+    Private Secure, LoggedIn As Boolean
+    Private Sender As String
+    Private ReadOnly Recipients As New List(Of String)
+
+    Public Sub New(client As TcpClient, mailFolder As String, certificate As X509Certificate2)
+        Me.Client = client
+        Me.MailFolder = mailFolder
+        Me.Certificate = certificate
+        Stream = client.GetStream()
+        Reader = New StreamReader(Stream, Encoding.UTF8)
+    End Sub
+
+    Public Sub Run()
+        Using Client
+            Reply("220 smtp.gmail.com ESMTP stand-in ready")
+            Do
+                Dim line As String = Reader.ReadLine()
+                If line Is Nothing Then Exit Do
+                Dim verb As String = line.Split(" "c)(0).ToUpperInvariant()
+                Dim argument As String = If(line.Length > verb.Length, line.Substring(verb.Length + 1), "")
+                Select Case verb
+                    Case "EHLO"
+                        Reply("250-smtp.gmail.com at your service")
+                        Reply(If(Secure, "250-AUTH LOGIN PLAIN", "250-STARTTLS"))
+                        Reply("250 8BITMIME")
+                    Case "HELO"
+                        Reply("250 smtp.gmail.com at your service")
+                    Case "STARTTLS"
+                        Reply("220 2.0.0 Ready to start TLS")
+                        Dim tls As New SslStream(Stream)
+                        tls.AuthenticateAsServer(Certificate, False, SslProtocols.Tls Or SslProtocols.Tls11 Or SslProtocols.Tls12 Or SslProtocols.Tls13, False)
+                        Stream = tls
+                        Reader = New StreamReader(Stream, Encoding.UTF8)
+                        Secure = True
+                    Case "AUTH"
+                        If Not Secure Then Reply("530 5.7.0 Must issue a STARTTLS command first.") Else Authenticate(argument)
+                    Case "MAIL"
+                        If Not LoggedIn Then
+                            Reply("530 5.7.0 Authentication Required.")
+                        Else
+                            Sender = argument
+                            Recipients.Clear()
+                            Reply("250 2.1.0 OK")
+                        End If
+                    Case "RCPT"
+                        If Sender Is Nothing Then
+                            Reply("503 5.5.1 MAIL first.")
+                        Else
+                            Recipients.Add(argument)
+                            Reply("250 2.1.5 OK")
+                        End If
+                    Case "DATA"
+                        If Recipients.Count = 0 Then Reply("503 5.5.1 RCPT first.") Else Store()
+                    Case "RSET"
+                        Sender = Nothing
+                        Recipients.Clear()
+                        Reply("250 2.1.5 Flushed")
+                    Case "NOOP"
+                        Reply("250 2.0.0 OK")
+                    Case "QUIT"
+                        Reply("221 2.0.0 closing connection")
+                        Exit Do
+                    Case Else
+                        Reply("502 5.5.1 Unrecognized command.")
+                End Select
+            Loop
+        End Using
+    End Sub
+
+    ''' <summary>AUTH PLAIN or LOGIN: any user with a password is let in.</summary>
+    Private Sub Authenticate(argument As String)
+        Dim parts As String() = argument.Split(" "c)
+        Dim user, password As String
+        Select Case parts(0).ToUpperInvariant()
+            Case "PLAIN"
+                Dim fields As String() = Decode(If(parts.Length > 1, parts(1), Ask(""))).Split(ChrW(0))
+                user = fields(1)
+                password = fields(2)
+            Case "LOGIN"
+                user = Decode(If(parts.Length > 1, parts(1), Ask("VXNlcm5hbWU6")))
+                password = Decode(Ask("UGFzc3dvcmQ6"))
+            Case Else
+                Reply("504 5.7.4 Unrecognized authentication type.")
+                Return
+        End Select
+        LoggedIn = user <> "" AndAlso password <> ""
+        Reply(If(LoggedIn, "235 2.7.0 Accepted", "535 5.7.8 Username and Password not accepted."))
+    End Sub
+
+    ''' <summary>DATA: the message up to the lone dot, stored whole as an .eml file.</summary>
+    Private Sub Store()
+        Reply("354 Go ahead")
+        Dim message As New StringBuilder()
+        Do
+            Dim line As String = Reader.ReadLine()
+            If line Is Nothing OrElse line = "." Then Exit Do
+            message.Append(If(line.StartsWith("."), line.Substring(1), line)).Append(vbCrLf)
+        Loop
+        File.WriteAllText(Path.Combine(MailFolder, Date.Now.ToString("yyyyMMdd-HHmmss-") & Guid.NewGuid().ToString("N") & ".eml"), message.ToString())
+        Sender = Nothing
+        Recipients.Clear()
+        Reply("250 2.0.0 OK queued")
+    End Sub
+
+    Private Function Ask(challenge As String) As String
+        Reply("334 " & challenge)
+        Return Reader.ReadLine()
+    End Function
+
+    Private Shared Function Decode(base64 As String) As String
+        Return Encoding.UTF8.GetString(Convert.FromBase64String(base64))
+    End Function
+
+    Private Sub Reply(line As String)
+        Dim bytes As Byte() = Encoding.UTF8.GetBytes(line & vbCrLf)
+        Stream.Write(bytes, 0, bytes.Length)
+        Stream.Flush()
+    End Sub
+End Class
