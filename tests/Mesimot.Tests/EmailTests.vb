@@ -14,11 +14,7 @@ Public Class EmailTests
 
     ''' <summary>The messages in the SMTP stand-in's folder, stubs/Servers/mail.</summary>
     Private Shared Function Stored() As String()
-        Dim folder As New DirectoryInfo(Variables.App_Path())
-        Do Until Directory.Exists(Path.Combine(folder.FullName, "stubs"))
-            folder = folder.Parent
-        Loop
-        Dim mail As String = Path.Combine(folder.FullName, "stubs", "Servers", "mail")
+        Dim mail As String = InCheckout("stubs", "Servers", "mail")
         Return If(Directory.Exists(mail), Directory.GetFiles(mail, "*.eml"), {})
     End Function
 

@@ -48,6 +48,15 @@ Public MustInherit Class FormsTest
         Return args.Handled
     End Function
 
+    ''' <summary>A path in the project's checkout, which holds the tests' build.</summary>
+    Protected Shared Function InCheckout(ParamArray parts As String()) As String
+        Dim folder As New DirectoryInfo(Variables.App_Path())
+        Do Until Directory.Exists(Path.Combine(folder.FullName, "stubs"))
+            folder = folder.Parent
+        Loop
+        Return Path.Combine({folder.FullName}.Concat(parts).ToArray())
+    End Function
+
     ''' <summary>The rows of a query on the program's database, read straight from the file.</summary>
     Protected Shared Function Query(sql As String, Optional file As String = Nothing) As DataTable
         Using connection As New SqliteConnection("Data Source=" & If(file, Path.Combine(Variables.App_Path(), "MesimotDb.mdb")))
