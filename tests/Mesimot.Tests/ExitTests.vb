@@ -32,7 +32,10 @@ Public Class ExitTests
         End Try
     End Sub
 
-    ''' <summary>The top-level window with that title (_NET_WM_NAME), once it shows.</summary>
+    ''' <summary>
+    ''' The top-level window with that title (_NET_WM_NAME), once it shows: a child of the root
+    ''' window, as under xvfb-run, where no window manager reparents it.
+    ''' </summary>
     Private Shared Function WindowTitled(display As IntPtr, title As String) As IntPtr
         Dim nameAtom As IntPtr = XInternAtom(display, "_NET_WM_NAME", False)
         Dim utf8Atom As IntPtr = XInternAtom(display, "UTF8_STRING", False)
