@@ -27,11 +27,7 @@ Public Class DialogTests
                       "שמירה: שמירת הסיסמא החדשה בוצעה בהצלחה"}, Boxes.Shown)
         Assert.Equal("4321", Query("SELECT PasValid FROM tblUser").Rows(0)(0))
 
-        Forms.frmMain.Dispose()
-        Forms.frmSismatKnisa = Nothing
-        Boxes.Shown.Clear()
-        StartProgram()
-        Dim login = Forms.frmSismatKnisa
+        Dim login = StartAgain()
         Assert.Equal("נא הקלד סיסמת כניסה", login.lblSismaKoteret.Text)
         login.txtNewSisma.Text = "1234"
         login.btnSaveNewSisma.PerformClick()

@@ -39,6 +39,15 @@ Public MustInherit Class FormsTest
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Ends this run of the main window and starts the program again: the login window.</summary>
+    Protected Function StartAgain() As Global.Mesimot.frmSismatKnisa
+        Forms.frmMain.Dispose()
+        Forms.frmSismatKnisa = Nothing
+        Boxes.Shown.Clear()
+        StartProgram()
+        Return Forms.frmSismatKnisa
+    End Function
+
     ''' <summary>Raises a control's KeyPress for a typed character; True when a handler refused it.</summary>
     Protected Shared Function Press(control As Control, key As Char) As Boolean
         Dim args As New KeyPressEventArgs(key)

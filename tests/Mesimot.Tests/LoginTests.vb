@@ -18,11 +18,7 @@ Public Class LoginTests
     <Fact>
     Public Sub LaterStartRefusesAWrongPasswordAndOpensOn1234()
         StartProgram()
-        Forms.frmMain.Dispose()
-        Forms.frmSismatKnisa = Nothing
-
-        StartProgram()
-        Dim login = Forms.frmSismatKnisa
+        Dim login = StartAgain()
         Assert.Equal("הסיסמא שלך היא: 1234", login.lblSismaKoteret.Text)
         login.txtNewSisma.Text = "9999"
         login.btnSaveNewSisma.PerformClick()
