@@ -20,6 +20,9 @@ Public Class LoginTests
         StartProgram()
         Dim login = StartAgain()
         Assert.Equal("הסיסמא שלך היא: 1234", login.lblSismaKoteret.Text)
+        Assert.Equal("ישראל ישראלי", Variables.SochenFullName)
+        Assert.Contains("support@software.example", Variables.SyumDemo)
+        Assert.Equal(0, Variables.Matzav)
         login.txtNewSisma.Text = "9999"
         login.btnSaveNewSisma.PerformClick()
         Assert.Equal({"שגיאה: סיסמא שגויה. נסה שוב"}, Boxes.Shown)
