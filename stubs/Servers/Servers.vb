@@ -88,8 +88,6 @@ Class SmtpSession
                         Reply("250-smtp.gmail.com at your service")
                         Reply(If(Secure, "250-AUTH LOGIN PLAIN", "250-STARTTLS"))
                         Reply("250 8BITMIME")
-                    Case "HELO"
-                        Reply("250 smtp.gmail.com at your service")
                     Case "STARTTLS"
                         Reply("220 2.0.0 Ready to start TLS")
                         Dim tls As New SslStream(Stream)
@@ -116,12 +114,6 @@ Class SmtpSession
                         End If
                     Case "DATA"
                         If Recipients.Count = 0 Then Reply("503 5.5.1 RCPT first.") Else Store()
-                    Case "RSET"
-                        Sender = Nothing
-                        Recipients.Clear()
-                        Reply("250 2.1.5 Flushed")
-                    Case "NOOP"
-                        Reply("250 2.0.0 OK")
                     Case "QUIT"
                         Reply("221 2.0.0 closing connection")
                         Exit Do
