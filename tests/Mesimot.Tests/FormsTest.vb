@@ -14,7 +14,6 @@ Public MustInherit Class FormsTest
     Protected ReadOnly Boxes As New MessageBoxes()
 
     Protected Sub New()
-        Variables.Matzav = 0
         For Each file As String In {"MesimotDb.mdb", "LogIn.txt"}
             IO.File.Delete(Path.Combine(Variables.App_Path(), file))
         Next
