@@ -15,6 +15,11 @@ Public Class TaskTests
         Main.btnSaveTizkoret.PerformClick()
     End Sub
 
+    Private Sub AddTwoTasksOfToday()
+        AddTask(Today, "07:45", "buy milk")
+        AddTask(Today, "16:20", "call Dan")
+    End Sub
+
     Private Function Listed() As String()
         Return Main.dtgTizkoret.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(4).Value)).ToArray()
     End Function
@@ -104,8 +109,7 @@ Public Class TaskTests
 
     <Fact>
     Public Sub TickingDoneSavesItForThatTask()
-        AddTask(Today, "07:45", "buy milk")
-        AddTask(Today, "16:20", "call Dan")
+        AddTwoTasksOfToday()
         Dim grid = Main.dtgTizkoret
         grid.CurrentCell = grid(3, Array.IndexOf(Listed(), "call Dan"))
         grid.BeginEdit(True)
@@ -117,8 +121,7 @@ Public Class TaskTests
 
     <Fact>
     Public Sub UpdateTakesTheFieldsForTheSelectedTaskAndRefusesAnEmptyText()
-        AddTask(Today, "07:45", "buy milk")
-        AddTask(Today, "16:20", "call Dan")
+        AddTwoTasksOfToday()
         SelectTask("call Dan")
         Main.txtTDate.Value = Today.AddDays(3)
         Main.txtTTime.Text = "18:05"
@@ -140,8 +143,7 @@ Public Class TaskTests
 
     <Fact>
     Public Sub DeleteRemovesTheSelectedTask()
-        AddTask(Today, "07:45", "buy milk")
-        AddTask(Today, "16:20", "call Dan")
+        AddTwoTasksOfToday()
         SelectTask("buy milk")
 
         Main.btnMesimaDelete.PerformClick()
