@@ -4,8 +4,12 @@
 '   whole, as it was sent, as an .eml file in the mail folder.
 ' - HTTP on port 80, for the vendor's ad list and download site: the files of the web folder,
 '   by their path.
-' Usage: Servers <mail folder> <web folder> <certificate .crt> <its key .key>, with OPENSSL_CONF
-' naming openssl.cnf beside this file, which lets TLS 1.0 in, as Mono's SmtpClient asks for it.
+' - HTTPS on port 443, for the vendor's contact form (www.tasksite.example): GET /contact/ gives a
+'   page with the form, and each POST there is stored as it was sent, its url-encoded fields, as a
+'   .txt file in the contact folder.
+' Usage: Servers <mail folder> <web folder> <SMTP certificate .crt> <its key .key> <contact folder>
+' <contact form certificate .crt> <its key .key>, with OPENSSL_CONF naming openssl.cnf beside this
+' file, which lets TLS 1.0 in, as Mono's SmtpClient asks for it.
 Imports System.IO
 Imports System.Net
 Imports System.Net.Security
@@ -22,6 +26,9 @@ Module Servers
         Dim webFolder As String = Path.GetFullPath(args(1))
         Dim certificate As X509Certificate2 = X509Certificate2.CreateFromPemFile(args(2), args(3))
         Directory.CreateDirectory(mailFolder)
+        Dim contactFolder As String = Path.GetFullPath(args(4))
+        Dim contactCertificate As X509Certificate2 = X509Certificate2.CreateFromPemFile(args(5), args(6))
+        Directory.CreateDirectory(contactFolder)
 
         Dim smtp As New TcpListener(IPAddress.Loopback, 587)
         smtp.Start()
@@ -30,6 +37,16 @@ Module Servers
                      Do
                          Dim client As TcpClient = smtp.AcceptTcpClient()
                          Task.Run(Sub() Call New SmtpSession(client, mailFolder, certificate).Run())
+                     Loop
+                 End Sub)
+
+        Dim contact As New TcpListener(IPAddress.Loopback, 443)
+        contact.Start()
+        Console.WriteLine("HTTPS on port 443; contact form posts go to " & contactFolder)
+        Task.Run(Sub()
+                     Do
+                         Dim client As TcpClient = contact.AcceptTcpClient()
+                         Task.Run(Sub() ContactForm(client, contactFolder, contactCertificate))
                      Loop
                  End Sub)
 
@@ -52,6 +69,43 @@ Module Servers
             context.Response.StatusCode = 404
         End If
         context.Response.Close()
+    End Sub
+
+    ''' <summary>One HTTPS request to the contact form, answered and closed.</summary>
+    Private Sub ContactForm(client As TcpClient, contactFolder As String, certificate As X509Certificate2)
+        Using client
+            Dim tls As New SslStream(client.GetStream())
+            tls.AuthenticateAsServer(certificate, False, SslProtocols.Tls Or SslProtocols.Tls11 Or SslProtocols.Tls12 Or SslProtocols.Tls13, False)
+            Dim reader As New StreamReader(tls, Encoding.ASCII)
+            Dim request As String() = reader.ReadLine().Split(" "c)
+            Dim headers As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            Do
+                Dim line As String = reader.ReadLine()
+                If String.IsNullOrEmpty(line) Then Exit Do
+                headers(line.Substring(0, line.IndexOf(":"c))) = line.Substring(line.IndexOf(":"c) + 1).Trim()
+            Loop
+            Dim status As String = "200 OK"
+            Dim page As String = "<!DOCTYPE html>" & vbCrLf & "<html><body><form method=""post"">" & vbCrLf &
+                String.Concat({"your-name", "your-email", "your-subject", "your-message"}.Select(Function(id) $"<input id=""{id}"" name=""{id}"">" & vbCrLf)) &
+                "<input type=""submit"">" & vbCrLf & "</form></body></html>" & vbCrLf
+            If Not request(1).Split("?"c)(0) = "/contact/" Then
+                status = "404 Not Found"
+                page = ""
+            ElseIf request(0) = "POST" Then
+                If headers.GetValueOrDefault("Expect") = "100-continue" Then Send(tls, "HTTP/1.1 100 Continue" & vbCrLf & vbCrLf)
+                Dim body(CInt(headers.GetValueOrDefault("Content-Length", "0")) - 1) As Char
+                reader.ReadBlock(body, 0, body.Length)
+                File.WriteAllText(Path.Combine(contactFolder, Date.Now.ToString("yyyyMMdd-HHmmss-") & Guid.NewGuid().ToString("N") & ".txt"), New String(body))
+                page = "<!DOCTYPE html>" & vbCrLf & "<html><body>Thank you for your message.</body></html>" & vbCrLf
+            End If
+            Send(tls, $"HTTP/1.1 {status}{vbCrLf}Content-Type: text/html; charset=utf-8{vbCrLf}Content-Length: {Encoding.UTF8.GetByteCount(page)}{vbCrLf}Connection: close{vbCrLf}{vbCrLf}{page}")
+        End Using
+    End Sub
+
+    Private Sub Send(stream As Stream, text As String)
+        Dim bytes As Byte() = Encoding.UTF8.GetBytes(text)
+        stream.Write(bytes, 0, bytes.Length)
+        stream.Flush()
     End Sub
 
 End Module

@@ -1,4 +1,6 @@
 Imports System.IO
+Imports System.Net
+Imports System.Reflection
 Imports System.Runtime.InteropServices
 
 ''' <summary>
@@ -16,8 +18,17 @@ Public Class ExitTests
         Return ProcessType.GetMethod("Start", {GetType(Diagnostics.ProcessStartInfo)}).Invoke(Nothing, {info})
     End Function
 
+    ''' <summary>The usage reports in the contact form stand-in's folder, stubs/Servers/contact.</summary>
+    Private Shared Function Reports() As String()
+        Dim contact As String = InCheckout("stubs", "Servers", "contact")
+        Return If(Directory.Exists(contact), Directory.GetFiles(contact), {})
+    End Function
+
     <Fact>
-    Public Sub ClosingTheMainWindowThanksTheUserAndThenTheProgramEnds()
+    Public Sub ClosingTheMainWindowSendsTheUsageReportThanksTheUserAndThenTheProgramEnds()
+        Query(File.ReadAllText(Path.Combine(Variables.App_Path(), "MesimotDb.sql")) & "INSERT INTO tblTizkoret (TDate, TTime, Tizkoret) VALUES " &
+              String.Join(", ", {"buy milk", "call Dan", "pay rent"}.Select(Function(task) $"(datetime('now', 'localtime'), datetime('now', 'localtime'), '{task}')")))
+        Dim before As String() = Reports()
         Dim program As Object = Run("mono", """" & Path.Combine(Variables.App_Path(), "Mesimot.exe") & """")
         Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
         Try
@@ -30,6 +41,16 @@ Public Class ExitTests
             XCloseDisplay(display)
             If Not program.HasExited Then program.Kill()
         End Try
+
+        Dim fields As Dictionary(Of String, String) = File.ReadAllText(Reports().Except(before).Single()).Split("&"c).Select(Function(field) field.Split("="c)).
+            ToDictionary(Function(pair) WebUtility.UrlDecode(pair(0)), Function(pair) WebUtility.UrlDecode(pair(1)))
+        Assert.Equal("משימות פעילה", fields("your-name"))
+        Assert.Equal("משימות פעילה", fields("your-subject"))
+        Dim report As String = fields("your-message")
+        Assert.Contains("גירסה= " & GetType(Variables).Assembly.GetCustomAttribute(Of AssemblyInformationalVersionAttribute)().InformationalVersion & vbNewLine, report)
+        Assert.Contains("מדינה= " & Globalization.CultureInfo.CurrentCulture.ToString() & vbNewLine, report)
+        Assert.Contains("hdsn= " & CStr(Query("SELECT HdSn FROM tblUser").Rows(0)(0)) & vbNewLine, report)
+        Assert.Contains("כמות תזכורות= 3" & vbNewLine, report)
     End Sub
 
     ''' <summary>
