@@ -20,6 +20,8 @@ Imports System.Text
 Imports System.Threading.Tasks
 
 Module Servers
+    ''' <summary>The TLS versions that the stand-ins take: from 1.0, which Mono's SmtpClient asks for.</summary>
+    Friend Const Protocols As SslProtocols = SslProtocols.Tls Or SslProtocols.Tls11 Or SslProtocols.Tls12 Or SslProtocols.Tls13
 
     Sub Main(args As String())
         Dim mailFolder As String = Path.GetFullPath(args(0))
@@ -30,25 +32,10 @@ Module Servers
         Dim contactCertificate As X509Certificate2 = X509Certificate2.CreateFromPemFile(args(5), args(6))
         Directory.CreateDirectory(contactFolder)
 
-        Dim smtp As New TcpListener(IPAddress.Loopback, 587)
-        smtp.Start()
+        Listen(587, Sub(client) Call New SmtpSession(client, mailFolder, certificate).Run())
         Console.WriteLine("SMTP on port 587; messages go to " & mailFolder)
-        Task.Run(Sub()
-                     Do
-                         Dim client As TcpClient = smtp.AcceptTcpClient()
-                         Task.Run(Sub() Call New SmtpSession(client, mailFolder, certificate).Run())
-                     Loop
-                 End Sub)
-
-        Dim contact As New TcpListener(IPAddress.Loopback, 443)
-        contact.Start()
+        Listen(443, Sub(client) ContactForm(client, contactFolder, contactCertificate))
         Console.WriteLine("HTTPS on port 443; contact form posts go to " & contactFolder)
-        Task.Run(Sub()
-                     Do
-                         Dim client As TcpClient = contact.AcceptTcpClient()
-                         Task.Run(Sub() ContactForm(client, contactFolder, contactCertificate))
-                     Loop
-                 End Sub)
 
         Dim web As New HttpListener()
         web.Prefixes.Add("http://*:80/")
@@ -57,6 +44,18 @@ Module Servers
         Do
             Serve(web.GetContext(), webFolder)
         Loop
+    End Sub
+
+    ''' <summary>Listens on a port of this machine and serves each client on a task of its own.</summary>
+    Private Sub Listen(port As Integer, serve As Action(Of TcpClient))
+        Dim listener As New TcpListener(IPAddress.Loopback, port)
+        listener.Start()
+        Task.Run(Sub()
+                     Do
+                         Dim client As TcpClient = listener.AcceptTcpClient()
+                         Task.Run(Sub() serve(client))
+                     Loop
+                 End Sub)
     End Sub
 
     Private Sub Serve(context As HttpListenerContext, webFolder As String)
@@ -75,7 +74,7 @@ Module Servers
     Private Sub ContactForm(client As TcpClient, contactFolder As String, certificate As X509Certificate2)
         Using client
             Dim tls As New SslStream(client.GetStream())
-            tls.AuthenticateAsServer(certificate, False, SslProtocols.Tls Or SslProtocols.Tls11 Or SslProtocols.Tls12 Or SslProtocols.Tls13, False)
+            tls.AuthenticateAsServer(certificate, False, Protocols, False)
             Dim reader As New StreamReader(tls, Encoding.ASCII)
             Dim request As String() = reader.ReadLine().Split(" "c)
             Dim headers As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
@@ -85,9 +84,7 @@ Module Servers
                 headers(line.Substring(0, line.IndexOf(":"c))) = line.Substring(line.IndexOf(":"c) + 1).Trim()
             Loop
             Dim status As String = "200 OK"
-            Dim page As String = "<!DOCTYPE html>" & vbCrLf & "<html><body><form method=""post"">" & vbCrLf &
-                String.Concat({"your-name", "your-email", "your-subject", "your-message"}.Select(Function(id) $"<input id=""{id}"" name=""{id}"">" & vbCrLf)) &
-                "<input type=""submit"">" & vbCrLf & "</form></body></html>" & vbCrLf
+            Dim page As String
             If Not request(1).Split("?"c)(0) = "/contact/" Then
                 status = "404 Not Found"
                 page = ""
@@ -97,12 +94,17 @@ Module Servers
                 reader.ReadBlock(body, 0, body.Length)
                 File.WriteAllText(Path.Combine(contactFolder, Date.Now.ToString("yyyyMMdd-HHmmss-") & Guid.NewGuid().ToString("N") & ".txt"), New String(body))
                 page = "<!DOCTYPE html>" & vbCrLf & "<html><body>Thank you for your message.</body></html>" & vbCrLf
+            Else
+                page = "<!DOCTYPE html>" & vbCrLf & "<html><body><form method=""post"">" & vbCrLf &
+                    String.Concat({"your-name", "your-email", "your-subject", "your-message"}.Select(Function(id) $"<input id=""{id}"" name=""{id}"">" & vbCrLf)) &
+                    "<input type=""submit"">" & vbCrLf & "</form></body></html>" & vbCrLf
             End If
             Send(tls, $"HTTP/1.1 {status}{vbCrLf}Content-Type: text/html; charset=utf-8{vbCrLf}Content-Length: {Encoding.UTF8.GetByteCount(page)}{vbCrLf}Connection: close{vbCrLf}{vbCrLf}{page}")
         End Using
     End Sub
 
-    Private Sub Send(stream As Stream, text As String)
+    ''' <summary>Writes text to a client as UTF-8, at once.</summary>
+    Friend Sub Send(stream As Stream, text As String)
         Dim bytes As Byte() = Encoding.UTF8.GetBytes(text)
         stream.Write(bytes, 0, bytes.Length)
         stream.Flush()
@@ -145,7 +147,7 @@ Class SmtpSession
                     Case "STARTTLS"
                         Reply("220 2.0.0 Ready to start TLS")
                         Dim tls As New SslStream(Stream)
-                        tls.AuthenticateAsServer(Certificate, False, SslProtocols.Tls Or SslProtocols.Tls11 Or SslProtocols.Tls12 Or SslProtocols.Tls13, False)
+                        tls.AuthenticateAsServer(Certificate, False, Protocols, False)
                         Stream = tls
                         Reader = New StreamReader(Stream, Encoding.UTF8)
                         Secure = True
@@ -223,8 +225,6 @@ Class SmtpSession
     End Function
 
     Private Sub Reply(line As String)
-        Dim bytes As Byte() = Encoding.UTF8.GetBytes(line & vbCrLf)
-        Stream.Write(bytes, 0, bytes.Length)
-        Stream.Flush()
+        Send(Stream, line & vbCrLf)
     End Sub
 End Class

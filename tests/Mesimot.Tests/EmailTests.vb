@@ -9,14 +9,8 @@ Public Class EmailTests
 
     Public Sub New()
         StartProgram()
-        Before = Stored()
+        Before = Stored("mail")
     End Sub
-
-    ''' <summary>The messages in the SMTP stand-in's folder, stubs/Servers/mail.</summary>
-    Private Shared Function Stored() As String()
-        Dim mail As String = InCheckout("stubs", "Servers", "mail")
-        Return If(Directory.Exists(mail), Directory.GetFiles(mail, "*.eml"), {})
-    End Function
 
     Private Sub Send(password As String, recipients As String)
         Boxes.WhenShown(Of frmEmail)(
@@ -38,7 +32,7 @@ Public Class EmailTests
         Send("secret", "a@example.com,b@example.com")
 
         Assert.Equal({"שליחה בוצעה: ההודעה נשלחה בהצלחה"}, Boxes.Shown)
-        Dim message As String = File.ReadAllText(Stored().Except(Before).Single())
+        Dim message As String = File.ReadAllText(Stored("mail").Except(Before).Single())
         Assert.Matches("(?m)^From: .*mesimot\.user@gmail\.com", message)
         Assert.Contains("To: a@example.com, b@example.com", message)
         Assert.Contains("Subject: Weekly tasks", message)
@@ -60,7 +54,7 @@ Public Class EmailTests
         Send("secret", "")
 
         Assert.Equal({"שגיאה: יש להוסיף נמענים לקבלת דואר אלקטרוני"}, Boxes.Shown)
-        Assert.Empty(Stored().Except(Before))
+        Assert.Empty(Stored("mail").Except(Before))
     End Sub
 
     <Fact>
@@ -68,7 +62,7 @@ Public Class EmailTests
         Send("", "a@example.com")
 
         Assert.Contains("5.7.8 Username and Password not accepted", Boxes.Shown.Single())
-        Assert.Empty(Stored().Except(Before))
+        Assert.Empty(Stored("mail").Except(Before))
         Assert.False(File.Exists(Path.Combine(Variables.App_Path(), "LogIn.txt")))
     End Sub
 End Class

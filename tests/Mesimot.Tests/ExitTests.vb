@@ -18,17 +18,11 @@ Public Class ExitTests
         Return ProcessType.GetMethod("Start", {GetType(Diagnostics.ProcessStartInfo)}).Invoke(Nothing, {info})
     End Function
 
-    ''' <summary>The usage reports in the contact form stand-in's folder, stubs/Servers/contact.</summary>
-    Private Shared Function Reports() As String()
-        Dim contact As String = InCheckout("stubs", "Servers", "contact")
-        Return If(Directory.Exists(contact), Directory.GetFiles(contact), {})
-    End Function
-
     <Fact>
     Public Sub ClosingTheMainWindowSendsTheUsageReportThanksTheUserAndThenTheProgramEnds()
         Query(File.ReadAllText(Path.Combine(Variables.App_Path(), "MesimotDb.sql")) & "INSERT INTO tblTizkoret (TDate, TTime, Tizkoret) VALUES " &
               String.Join(", ", {"buy milk", "call Dan", "pay rent"}.Select(Function(task) $"(datetime('now', 'localtime'), datetime('now', 'localtime'), '{task}')")))
-        Dim before As String() = Reports()
+        Dim before As String() = Stored("contact")
         Dim program As Object = Run("mono", """" & Path.Combine(Variables.App_Path(), "Mesimot.exe") & """")
         Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
         Try
@@ -42,7 +36,7 @@ Public Class ExitTests
             If Not program.HasExited Then program.Kill()
         End Try
 
-        Dim fields As Dictionary(Of String, String) = File.ReadAllText(Reports().Except(before).Single()).Split("&"c).Select(Function(field) field.Split("="c)).
+        Dim fields As Dictionary(Of String, String) = File.ReadAllText(Stored("contact").Except(before).Single()).Split("&"c).Select(Function(field) field.Split("="c)).
             ToDictionary(Function(pair) WebUtility.UrlDecode(pair(0)), Function(pair) WebUtility.UrlDecode(pair(1)))
         Assert.Equal("משימות פעילה", fields("your-name"))
         Assert.Equal("משימות פעילה", fields("your-subject"))

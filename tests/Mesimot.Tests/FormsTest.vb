@@ -65,6 +65,12 @@ Public MustInherit Class FormsTest
         Return Path.Combine({folder.FullName}.Concat(parts).ToArray())
     End Function
 
+    ''' <summary>The files that a stand-in server stored in its folder, stubs/Servers/(folder).</summary>
+    Protected Shared Function Stored(folder As String) As String()
+        Dim serverFolder As String = InCheckout("stubs", "Servers", folder)
+        Return If(Directory.Exists(serverFolder), Directory.GetFiles(serverFolder), {})
+    End Function
+
     ''' <summary>The rows of a query on the program's database, read straight from the file.</summary>
     Protected Shared Function Query(sql As String, Optional file As String = Nothing) As DataTable
         Using connection As New SqliteConnection("Data Source=" & If(file, Path.Combine(Variables.App_Path(), "MesimotDb.mdb")))
