@@ -91,6 +91,8 @@ Public Class frmEmail
             Catch ex As Exception
                 Cursor.Current = Cursors.Default
                 MsgBox(ex.ToString)
+            Finally
+                MailMsg.Dispose()
             End Try
         End If
     End Sub

@@ -47,15 +47,21 @@ Public Class frmGibuy
     Private Sub btnGibuy_Click(sender As Object, e As EventArgs) Handles btnGibuy.Click
         Me.Cursor = Cursors.WaitCursor
         Dim newDirectory As String
-        ' Builds a folder name in the form day-month-year-hh-mm-ss, with day and month unpadded,
-        ' so each backup gets its own folder.
-        newDirectory = txtDirectoryDestination.Text & "\GibuyMesimot-" & DatePart("d", Now) & "-" & DatePart("m", Now) & "-" & DatePart("yyyy", Now) & "-" & Format(Now, "hh-mm-ss")
-        CreateDirectory(newDirectory)
-        ' The leading backslash is needed because newDirectory has no trailing separator.
-        Dim fileName As String = "\MesimotDb.mdb"
-        Dim source As String = App_Path() & "\MesimotDb.mdb"
-        Dim dest As String = newDirectory & fileName
-        FileCopy(source, dest)
+        ' Builds a folder name in the form day-month-year-HH-mm-ss, with day and month unpadded and a
+        ' 24-hour clock, so each backup gets its own folder.
+        newDirectory = txtDirectoryDestination.Text & "\GibuyMesimot-" & DatePart("d", Now) & "-" & DatePart("m", Now) & "-" & DatePart("yyyy", Now) & "-" & Format(Now, "HH-mm-ss")
+        Try
+            CreateDirectory(newDirectory)
+            ' The leading backslash is needed because newDirectory has no trailing separator.
+            Dim fileName As String = "\MesimotDb.mdb"
+            Dim source As String = App_Path() & "\MesimotDb.mdb"
+            Dim dest As String = newDirectory & fileName
+            FileCopy(source, dest)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBox("הגיבוי לא בוצע" & vbNewLine & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRtlReading, "גיבוי")
+            Exit Sub
+        End Try
         Me.Cursor = Cursors.Default
         MsgBox("הגיבוי בוצע בהצלחה", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRtlReading, "גיבוי")
         Me.Close()

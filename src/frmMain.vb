@@ -528,6 +528,10 @@ Public Class frmMain
             End If
         End With
 
+        ' In a leap year month 6 is Adar I and month 7 Adar II, and each month after them comes one later.
+        Dim Meuberet As Boolean = New Globalization.HebrewCalendar().IsLeapYear(dteTemp(0))
+        Dim AdarBet As Boolean = Meuberet And dteTemp(1) = 7
+        If Meuberet And dteTemp(1) > 6 Then dteTemp(1) -= 1
         With dteTemp(1).ToString
             If .Equals("1") Then
                 Ivri &= " בתשרי"
@@ -555,6 +559,7 @@ Public Class frmMain
                 Ivri &= " באלול"
             End If
         End With
+        If Meuberet And dteTemp(1) = 6 Then Ivri &= If(AdarBet, " ב", " א")
         lblHebrew.Text = Ivri & " שנת " & dteTemp(0).ToString
     End Sub
 
@@ -633,7 +638,7 @@ Public Class frmMain
             If Response = MsgBoxResult.Yes Then
                 Try
                     Cursor = Cursors.WaitCursor
-                    Dim URL = "http://www.downloads.example/showmypc.exe"
+                    Dim URL = "https://www.downloads.example/showmypc.exe"
                     Dim FileCopyName As String = App_Path() & "\Showmypc.exe"
                     My.Computer.Network.DownloadFile(URL, FileCopyName, "", "", False, 500000, True)
                     Cursor = Cursors.Default
@@ -1021,6 +1026,10 @@ Public Class frmMain
         sqlUP = "SELECT TizkoretId,TDate,TTime,Tizkoret FROM tblTizkoret WHERE TizkoretId = " & TizkoretIdChoose
         daUP = New OleDbDataAdapter(sqlUP, con)
         daUP.Fill(dsUP, "TizkoretIdkun")
+        If dsUP.Tables("TizkoretIdkun").Rows.Count < 1 Then
+            MsgBox("לא נבחרה משימה לעדכון", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Critical, "שגיאה")
+            Exit Sub
+        End If
 
         Dim cmdBuilder As New OleDbCommandBuilder(daUP)
 

@@ -41,18 +41,24 @@ Public Class frmSismaUpdate
             Exit Sub
         End If
         con.Open()
-        ds.Clear()
-        sql = "SELECT * FROM tblUser WHERE PasValid = ?"
+        Try
+            ds.Clear()
+            sql = "SELECT * FROM tblUser WHERE PasValid = ?"
 
-        da = New OleDbDataAdapter(sql, con)
-        da.SelectCommand.Parameters.AddWithValue("@PasValid", lblSismaCurrent.Text)
-        da.Fill(ds, "Idkun")
-        Dim cb As New OleDbCommandBuilder(da)
-        ds.Tables("Idkun").Rows(0).Item(5) = txtNewSisma.Text
+            da = New OleDbDataAdapter(sql, con)
+            da.SelectCommand.Parameters.AddWithValue("@PasValid", lblSismaCurrent.Text)
+            da.Fill(ds, "Idkun")
+            If ds.Tables("Idkun").Rows.Count < 1 Then
+                MsgBox("המשתמש לא נמצא. הסיסמא לא נשמרה", MsgBoxStyle.Critical, "שגיאה")
+                Exit Sub
+            End If
+            Dim cb As New OleDbCommandBuilder(da)
+            ds.Tables("Idkun").Rows(0).Item(5) = txtNewSisma.Text
 
-        da.Update(ds, "Idkun")
-
-        con.Close()
+            da.Update(ds, "Idkun")
+        Finally
+            con.Close()
+        End Try
         MsgBox("שמירת הסיסמא החדשה בוצעה בהצלחה", MsgBoxStyle.OkOnly, "שמירה")
         Me.Close()
     End Sub

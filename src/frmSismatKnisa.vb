@@ -176,8 +176,8 @@ Public Class frmSismatKnisa
         GetHDSerialNo = oDisk("VolumeSerialNumber").ToString()
     End Function
     Private Sub btnSaveNewSisma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveNewSisma.Click
-        If txtNewSisma.Text = "2268" Then
-            Variables.GalsaNor = "2268"
+        If My.Settings.SismaRashit <> "" AndAlso txtNewSisma.Text = My.Settings.SismaRashit Then
+            Variables.GalsaNor = txtNewSisma.Text
             picLoading.Visible = True
             txtNewSisma.Visible = False
             btnSaveNewSisma.Visible = False

@@ -39,6 +39,16 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        '''<summary>A master password that opens the program on this installation alone; when empty, none does.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property SismaRashit() As String
+            Get
+                Return CType(Me("SismaRashit"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -2,14 +2,16 @@
 ' - SMTP on port 587 of this machine, for smtp.gmail.com: EHLO, STARTTLS with a certificate for
 '   smtp.gmail.com, AUTH LOGIN and PLAIN, MAIL FROM, RCPT TO and DATA; each message is stored
 '   whole, as it was sent, as an .eml file in the mail folder.
-' - HTTP on port 80, for the vendor's ad list and download site: the files of the web folder,
-'   by their path.
-' - HTTPS on port 443, for the vendor's contact form (www.tasksite.example): GET /contact/ gives a
-'   page with the form, and each POST there is stored as it was sent, its url-encoded fields, as a
-'   .txt file in the contact folder.
+' - HTTP on port 80, for the vendor's ad list: the files of the web folder, by their path.
+' - HTTPS on port 443, each name with its own certificate, chosen by the name that the client asks
+'   for: for the vendor's contact form (www.tasksite.example), GET /contact/ gives a page with the
+'   form, and each POST there is stored as it was sent, its url-encoded fields, as a .txt file in
+'   the contact folder; for the vendor's download site (www.downloads.example), the files of the
+'   downloads folder, by their path.
 ' Usage: Servers <mail folder> <web folder> <SMTP certificate .crt> <its key .key> <contact folder>
-' <contact form certificate .crt> <its key .key>, with OPENSSL_CONF naming openssl.cnf beside this
-' file, which lets TLS 1.0 in, as Mono's SmtpClient asks for it.
+' <contact form certificate .crt> <its key .key> <downloads folder> <download site certificate .crt>
+' <its key .key>, with OPENSSL_CONF naming openssl.cnf beside this file, which lets TLS 1.0 in, as
+' Mono's SmtpClient asks for it.
 Imports System.IO
 Imports System.Net
 Imports System.Net.Security
@@ -29,13 +31,16 @@ Module Servers
         Dim certificate As X509Certificate2 = X509Certificate2.CreateFromPemFile(args(2), args(3))
         Directory.CreateDirectory(mailFolder)
         Dim contactFolder As String = Path.GetFullPath(args(4))
-        Dim contactCertificate As X509Certificate2 = X509Certificate2.CreateFromPemFile(args(5), args(6))
         Directory.CreateDirectory(contactFolder)
+        Dim downloadsFolder As String = Path.GetFullPath(args(7))
+        Dim certificates As New Dictionary(Of String, X509Certificate2) From {
+            {"www.tasksite.example", X509Certificate2.CreateFromPemFile(args(5), args(6))},
+            {"www.downloads.example", X509Certificate2.CreateFromPemFile(args(8), args(9))}}
 
         Listen(587, Sub(client) Call New SmtpSession(client, mailFolder, certificate).Run())
         Console.WriteLine("SMTP on port 587; messages go to " & mailFolder)
-        Listen(443, Sub(client) ContactForm(client, contactFolder, contactCertificate))
-        Console.WriteLine("HTTPS on port 443; contact form posts go to " & contactFolder)
+        Listen(443, Sub(client) Https(client, certificates, contactFolder, downloadsFolder))
+        Console.WriteLine("HTTPS on port 443; contact form posts go to " & contactFolder & ", downloads from " & downloadsFolder)
 
         Dim web As New HttpListener()
         web.Prefixes.Add("http://*:80/")
@@ -58,9 +63,15 @@ Module Servers
                  End Sub)
     End Sub
 
+    ''' <summary>The file of a folder that a URL's path names, or Nothing when there is none.</summary>
+    Private Function WebFile(folder As String, urlPath As String) As String
+        Dim file As String = Path.GetFullPath(Path.Combine(folder, Uri.UnescapeDataString(urlPath.Split("?"c)(0)).TrimStart("/"c)))
+        Return If(file.StartsWith(folder & Path.DirectorySeparatorChar) AndAlso IO.File.Exists(file), file, Nothing)
+    End Function
+
     Private Sub Serve(context As HttpListenerContext, webFolder As String)
-        Dim file As String = Path.GetFullPath(Path.Combine(webFolder, Uri.UnescapeDataString(context.Request.Url.AbsolutePath).TrimStart("/"c)))
-        If file.StartsWith(webFolder & Path.DirectorySeparatorChar) AndAlso IO.File.Exists(file) Then
+        Dim file As String = WebFile(webFolder, context.Request.Url.AbsolutePath)
+        If file IsNot Nothing Then
             Dim body As Byte() = IO.File.ReadAllBytes(file)
             context.Response.ContentLength64 = body.Length
             context.Response.OutputStream.Write(body, 0, body.Length)
@@ -70,11 +81,12 @@ Module Servers
         context.Response.Close()
     End Sub
 
-    ''' <summary>One HTTPS request to the contact form, answered and closed.</summary>
-    Private Sub ContactForm(client As TcpClient, contactFolder As String, certificate As X509Certificate2)
+    ''' <summary>One HTTPS request, to the contact form or the download site, answered and closed.</summary>
+    Private Sub Https(client As TcpClient, certificates As Dictionary(Of String, X509Certificate2), contactFolder As String, downloadsFolder As String)
         Using client
             Dim tls As New SslStream(client.GetStream())
-            tls.AuthenticateAsServer(certificate, False, Protocols, False)
+            tls.AuthenticateAsServer(New SslServerAuthenticationOptions With {
+                .ServerCertificateSelectionCallback = Function(sender, host) certificates(host), .EnabledSslProtocols = Protocols})
             Dim reader As New StreamReader(tls, Encoding.ASCII)
             Dim request As String() = reader.ReadLine().Split(" "c)
             Dim headers As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
@@ -85,7 +97,13 @@ Module Servers
             Loop
             Dim status As String = "200 OK"
             Dim page As String
-            If Not request(1).Split("?"c)(0) = "/contact/" Then
+            If tls.TargetHostName = "www.downloads.example" Then
+                Dim file As String = WebFile(downloadsFolder, request(1))
+                Dim body As Byte() = If(file Is Nothing, {}, IO.File.ReadAllBytes(file))
+                Send(tls, $"HTTP/1.1 {If(file Is Nothing, "404 Not Found", status)}{vbCrLf}Content-Length: {body.Length}{vbCrLf}Connection: close{vbCrLf}{vbCrLf}")
+                tls.Write(body, 0, body.Length)
+                Return
+            ElseIf Not request(1).Split("?"c)(0) = "/contact/" Then
                 status = "404 Not Found"
                 page = ""
             ElseIf request(0) = "POST" Then

@@ -9,7 +9,7 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub ChangingThePasswordRefusesEmptyAnd1234ThenSavesItForTheNextLogin()
+    Public Sub ChangingThePasswordRefusesEmptyAnd1234ThenSavesItForTheNextLoginAndSaysWhenTheUserIsGone()
         Dim current As String = Nothing
         Boxes.WhenShown(Of frmSismaUpdate)(
             Sub(dialog)
@@ -35,29 +35,45 @@ Public Class DialogTests
         login.txtNewSisma.Text = "4321"
         login.btnSaveNewSisma.PerformClick()
         Assert.True(Forms.frmMain.Visible)
+
+        Query("DELETE FROM tblUser")
+        Boxes.WhenShown(Of frmSismaUpdate)(
+            Sub(dialog)
+                dialog.txtNewSisma.Text = "5555"
+                dialog.btnSaveNewSisma.PerformClick()
+                dialog.Close()
+            End Sub)
+        Forms.frmMain.btnSisma.PerformClick()
+        Assert.Equal({"שגיאה: המשתמש לא נמצא. הסיסמא לא נשמרה"}, Boxes.Shown.Skip(1))
     End Sub
 
     <Fact>
-    Public Sub BackupIsEnabledByAChosenFolderAndCopiesTheDatabaseIntoANewFolderThere()
+    Public Sub BackupIsEnabledByAChosenFolderAndCopiesTheDatabaseIntoANewFolderThereOrSaysWhyNot()
         Dim target As String = Path.Combine(Path.GetTempPath(), "MesimotBackup-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(target)
         Dim main = Forms.frmMain
         main.txtTizkoret.Text = "buy milk"
         main.btnSaveTizkoret.PerformClick()
         Dim enabledBeforeChoosing As Boolean = True
+        Dim cursorAfterFailing As Cursor = Nothing
         Boxes.WhenShown(Of frmGibuy)(
             Sub(dialog)
                 enabledBeforeChoosing = dialog.btnGibuy.Enabled OrElse dialog.txtDirectoryDestination.Enabled
-                dialog.txtDirectoryDestination.Text = target ' as the folder browser puts the chosen folder
+                dialog.txtDirectoryDestination.Text = "/proc" ' as the folder browser puts the chosen folder; no folder can be made there
+                dialog.btnGibuy.PerformClick()
+                cursorAfterFailing = dialog.Cursor
+                dialog.txtDirectoryDestination.Text = target
                 dialog.btnGibuy.PerformClick()
             End Sub)
         main.btnGibuy.PerformClick()
 
         Assert.False(enabledBeforeChoosing)
+        Assert.StartsWith("גיבוי: הגיבוי לא בוצע" & vbLf, Boxes.Shown(0).Replace(vbCr, ""))
+        Assert.Equal(Cursors.Default, cursorAfterFailing)
         Dim made As String = Directory.GetDirectories(target).Single()
         Assert.Matches("[/\\]GibuyMesimot-\d{1,2}-\d{1,2}-\d{4}-\d{2}-\d{2}-\d{2}$", made)
         Assert.Equal("buy milk", Query("SELECT Tizkoret FROM tblTizkoret", Path.Combine(made, "MesimotDb.mdb")).Rows(0)(0))
-        Assert.Equal({"גיבוי: הגיבוי בוצע בהצלחה"}, Boxes.Shown)
+        Assert.Equal("גיבוי: הגיבוי בוצע בהצלחה", Boxes.Shown(1))
         Directory.Delete(target, True)
     End Sub
 

@@ -120,7 +120,12 @@ Public Class TaskTests
     End Sub
 
     <Fact>
-    Public Sub UpdateTakesTheFieldsForTheSelectedTaskAndRefusesAnEmptyText()
+    Public Sub UpdateTakesTheFieldsForTheSelectedTaskAndRefusesAnEmptyTextOrNoTask()
+        Main.txtTizkoret.Text = "call Dan"
+        Main.btnMesimaUpdate.PerformClick()
+        Assert.Equal({"שגיאה: לא נבחרה משימה לעדכון"}, Boxes.Shown)
+        Boxes.Shown.Clear()
+
         AddTwoTasksOfToday()
         SelectTask("call Dan")
         Main.txtTDate.Value = Today.AddDays(3)

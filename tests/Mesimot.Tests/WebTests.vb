@@ -82,7 +82,7 @@ Public Class WebTests
         Assert.StartsWith("קובץ לא קיים: ", Boxes.Shown(0))
         Assert.StartsWith("הורדה החלה: ", Boxes.Shown(1))
         Dim program As String = Path.Combine(Variables.App_Path(), "Showmypc.exe")
-        Assert.Equal(IO.File.ReadAllBytes(InCheckout("stubs", "Servers", "www", "showmypc.exe")), IO.File.ReadAllBytes(program))
+        Assert.Equal(IO.File.ReadAllBytes(InCheckout("stubs", "Servers", "downloads", "showmypc.exe")), IO.File.ReadAllBytes(program))
 
         Forms.frmMain.btnRemote.PerformClick()
         Dim started As Integer = 0
