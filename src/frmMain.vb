@@ -145,7 +145,6 @@ Public Class frmMain
         TextToMsgBox &= "אתר לדוגמה" & vbNewLine
         TextToMsgBox &= "https://www.tasksite.example/mesimot" & vbNewLine
         TextToMsgBox &= "info@tasksite.example" & vbNewLine
-        TextToMsgBox = If(TextToMsgBox Is Nothing, "", TextToMsgBox)
         MsgBox(TextToMsgBox, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "יציאה")
         End
 
@@ -258,7 +257,7 @@ Public Class frmMain
 
         Randomize()
         AdsMone = Ran.Next(1, lstAdsInSoftware.Items.Count)
-        AdsMone = Int(AdsMone / (3))
+        AdsMone = Int(AdsMone / 3)
         AdsMone *= 3
 
     End Sub
@@ -646,8 +645,7 @@ Public Class frmMain
                     TextToMsgBox = "ההורדה מתבצעת כעת. גודל הקובץ הוא כ 2 מגהביט" & vbNewLine
                     TextToMsgBox &= vbNewLine
                     TextToMsgBox &= "נסה להפעיל את הסיוע מרחוק בעוד מספר דקות" & vbNewLine
-                    TextToMsgBox = If(TextToMsgBox Is Nothing, "", TextToMsgBox)
-                    MsgBox(TextToMsgBox, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "הורדה החלה")
+                                MsgBox(TextToMsgBox, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "הורדה החלה")
 
                 Catch ex2 As Exception
                     MsgBox(ex2.Message)
@@ -743,9 +741,7 @@ Public Class frmMain
 
         End Select
 
-        If String.IsNullOrEmpty(txtSearch.Text) Then
-            sqlTZ = sqlTZ
-        Else
+        If Not String.IsNullOrEmpty(txtSearch.Text) Then
             sqlTZ = "SELECT TizkoretId,TDate,TTime,Butza,Tizkoret FROM tblTizkoret WHERE ((TDate  LIKE ?) OR " _
                                                     & "(TTime  LIKE ?) OR " _
                                                     & "(Tizkoret  LIKE ?))" _
@@ -838,7 +834,6 @@ Public Class frmMain
 
     Private Sub dtgTizkoret_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dtgTizkoret.CellEnter
         Dim MarkedRow As Integer = dtgTizkoret.CurrentRow.Index
-        Dim Selidx As Integer = 0
         On Error Resume Next
         TizkoretIdChoose = dtgTizkoret(0, MarkedRow).Value.ToString
         HatzegTizkoret()
@@ -959,7 +954,7 @@ Public Class frmMain
 
 #Region "Rashi"
     Private Sub txtTTime_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTTime.KeyPress
-        e.Handled = Not (Char.IsDigit(e.KeyChar) Or e.KeyChar() = ":")
+        e.Handled = Not (Char.IsDigit(e.KeyChar) Or e.KeyChar = ":")
     End Sub
 
     Private Sub txtTTime_LostFocus(sender As Object, e As EventArgs) Handles txtTTime.LostFocus

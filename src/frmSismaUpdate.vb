@@ -26,7 +26,7 @@ Public Class frmSismaUpdate
         If MaxRows < 1 Then
             lblSismaCurrent.Text = "1234"
         Else
-            lblSismaCurrent.Text = CType(ds.Tables("Sisma").Rows(0).Item(5), String)
+            lblSismaCurrent.Text = ds.Tables("Sisma").Rows(0).Item(5)
         End If
         con.Close()
     End Sub
@@ -64,7 +64,7 @@ Public Class frmSismaUpdate
     End Sub
 
     Private Sub txtNewSisma_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNewSisma.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             Call btnSaveNewSisma_Click(sender, e)
         End If
     End Sub
