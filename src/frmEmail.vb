@@ -23,7 +23,7 @@ Public Class frmEmail
     Dim NovDbIndicator As Byte
 
     Private Sub btnBitul_Click(sender As Object, e As EventArgs) Handles btnBitul.Click
-        MsgBox("לא בוצעה אף פעולה", 64 + 1048576, "ביטול")
+        MsgBox("לא בוצעה אף פעולה", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
         Me.Close()
     End Sub
 
@@ -76,7 +76,7 @@ Public Class frmEmail
                 MailClnt.EnableSsl = True
                 MailClnt.Credentials = New System.Net.NetworkCredential(SenderEmailAddress, txtSismaEmail.Text)
                 ' With EnableSsl on port 587, the client upgrades the connection through STARTTLS.
-                MailClnt.Port = "587"
+                MailClnt.Port = 587
                 MailClnt.Send(MailMsg)
                 Cursor.Current = Cursors.Default
                 ' The login is saved only after a successful send, so credentials that were
@@ -84,9 +84,7 @@ Public Class frmEmail
                 If chkRememberMe.Checked = True Then
                     ShmorSisma()
                 End If
-                ' The style is 64 for information, 524288 for right alignment and 1048576 for
-                ' right-to-left reading.
-                MsgBox("ההודעה נשלחה בהצלחה", 64 + 524288 + 1048576, "שליחה בוצעה")
+                MsgBox("ההודעה נשלחה בהצלחה", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שליחה בוצעה")
                 Me.Close()
             Catch ex As Exception
                 Cursor.Current = Cursors.Default
@@ -99,17 +97,17 @@ Public Class frmEmail
 
     Private Sub ShmorSisma()
         Dim FPath As String = App_Path() & "LogIn.txt"
-        Dim FReader As New IO.StreamWriter(FPath)
+        Dim FWriter As New IO.StreamWriter(FPath)
         Try
-            FReader.WriteLine(txtSenderEmail.Text)
+            FWriter.WriteLine(txtSenderEmail.Text)
             ' The password is protected with DPAPI for the current Windows user, so only that user
             ' on this computer can read it back. Base64 keeps it on a single line, which is the
             ' second line that the loader reads.
-            FReader.WriteLine(Convert.ToBase64String(ProtectedData.Protect(Encoding.UTF8.GetBytes(txtSismaEmail.Text), Nothing, DataProtectionScope.CurrentUser)))
+            FWriter.WriteLine(Convert.ToBase64String(ProtectedData.Protect(Encoding.UTF8.GetBytes(txtSismaEmail.Text), Nothing, DataProtectionScope.CurrentUser)))
         Catch ex As Exception
 
         End Try
-        FReader.Close()
+        FWriter.Close()
     End Sub
 
     ''' <summary>
