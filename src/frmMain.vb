@@ -269,7 +269,7 @@ Public Class frmMain
             Application.DoEvents()
         End While
 
-        ShelachToSql()
+        ShelachToContact()
 
         wbrContact.Visible = False
 
@@ -336,7 +336,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub ShelachToSql()
+    Private Sub ShelachToContact()
         Cursor = Cursors.WaitCursor
 
         Dim VersionNumber As String
@@ -349,13 +349,13 @@ Public Class frmMain
 
         KamutPeulot()
 
-        Dim TextToSql As String
-        TextToSql = "תוכנה - משימות" & vbNewLine & "גירסה= " & VersionNumber & vbNewLine & "סוג  = חינם" & vbNewLine & "מדינה= " & Medina & vbNewLine & "hdsn= " & NihulHdSn & vbNewLine & "כמות תזכורות= " & SachPeulot & vbNewLine & "סיכום: " & Peilut
+        Dim TextToContact As String
+        TextToContact = "תוכנה - משימות" & vbNewLine & "גירסה= " & VersionNumber & vbNewLine & "סוג  = חינם" & vbNewLine & "מדינה= " & Medina & vbNewLine & "hdsn= " & NihulHdSn & vbNewLine & "כמות תזכורות= " & SachPeulot & vbNewLine & "סיכום: " & Peilut
         Try
             wbrContact.Document.GetElementById("your-name").SetAttribute("value", "משימות פעילה")
             wbrContact.Document.GetElementById("your-email").SetAttribute("value", "user@mail.example")
             wbrContact.Document.GetElementById("your-subject").SetAttribute("value", "משימות פעילה")
-            wbrContact.Document.GetElementById("your-message").SetAttribute("value", TextToSql)
+            wbrContact.Document.GetElementById("your-message").SetAttribute("value", TextToContact)
             Threading.Thread.Sleep(1000)
             wbrContact.AllowNavigation = True
             wbrContact.Document.Forms(0).InvokeMember("submit")
