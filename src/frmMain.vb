@@ -645,7 +645,7 @@ Public Class frmMain
                     TextToMsgBox = "ההורדה מתבצעת כעת. גודל הקובץ הוא כ 2 מגהביט" & vbNewLine
                     TextToMsgBox &= vbNewLine
                     TextToMsgBox &= "נסה להפעיל את הסיוע מרחוק בעוד מספר דקות" & vbNewLine
-                                MsgBox(TextToMsgBox, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "הורדה החלה")
+                    MsgBox(TextToMsgBox, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "הורדה החלה")
 
                 Catch ex2 As Exception
                     MsgBox(ex2.Message)
